@@ -132,7 +132,7 @@ Partial Class Main
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "Main"
-        Me.ShowInTaskbar = False
+        Me.ShowInTaskbar = True
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "SymeBex 변환 로그"
         Me.ResumeLayout(False)

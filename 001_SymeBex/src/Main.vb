@@ -559,9 +559,9 @@ Public Class Main
                             ElseIf smi컬러표시.Text = "ivory" Then
                                 smi컬러표시.Text = "fffff0"
                             ElseIf smi컬러표시.Text = "azure" Then
-                                smi컬러표시.Text = "fffafa"
-                            ElseIf smi컬러표시.Text = "snow" Then
                                 smi컬러표시.Text = "f0ffff"
+                            ElseIf smi컬러표시.Text = "snow" Then
+                                smi컬러표시.Text = "fffafa"
                             ElseIf smi컬러표시.Text = "white" Then
                                 smi컬러표시.Text = "ffffff"
                             ElseIf smi컬러표시.Text = "gainsboro" Then
