@@ -51,6 +51,8 @@ namespace DorrivikPlayer
             // of "0" as "no video size known", so these resets matter beyond what is displayed.
             this.TimeEX = 0;
             this.PlayPauseBTN.Text = "재생";
+            this.PlayVL = "STOP";
+            this.상태라벨.Text = "준비";
             this.SeekTB.Value = 0;
             this.NowTimeSec.Text = "0";
             this.TotalTimeSec.Text = "0";
@@ -282,7 +284,7 @@ namespace DorrivikPlayer
             try
             {
                 global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.MediaEventEx);
-                int num3 = this.MediaEventEx.SetNotifyWindow(System.IntPtr.Zero, this.WM_GRAPHNOTIFY, System.IntPtr.Zero);
+                int num3 = this.MediaEventEx.SetNotifyWindow(System.IntPtr.Zero, MainForm.WM_GRAPHNOTIFY, System.IntPtr.Zero);
                 global::DirectShowLib.DsError.ThrowExceptionForHR(num3);
                 MediaEventEx = null;
             }
@@ -369,7 +371,7 @@ namespace DorrivikPlayer
                 // Graph events are posted to the video panel as WM_GRAPHNOTIFY. The video window
                 // becomes a clipped child of the same panel and takes its mouse and keyboard
                 // messages.
-                int hr = this.MediaEventEx.SetNotifyWindow(this.DMVideoWindow.Handle, this.WM_GRAPHNOTIFY, System.IntPtr.Zero);
+                int hr = this.MediaEventEx.SetNotifyWindow(this.DMVideoWindow.Handle, MainForm.WM_GRAPHNOTIFY, System.IntPtr.Zero);
                 this.VideoWindow.put_Owner(this.DMVideoWindow.Handle);
                 this.VideoWindow.put_MessageDrain(this.DMVideoWindow.Handle);
                 this.VideoWindow.put_WindowStyle(global::DirectShowLib.WindowStyle.Child | global::DirectShowLib.WindowStyle.ClipSiblings);

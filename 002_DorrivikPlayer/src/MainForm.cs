@@ -6,12 +6,10 @@ using System.Runtime.InteropServices;
 using System.Security;
 using System.Windows.Forms;
 using DirectShowLib;
-using DirectShowLib.DMO;
 using MediaFoundation;
 
 namespace DorrivikPlayer
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class MainForm : Form
     {
         // Fields
