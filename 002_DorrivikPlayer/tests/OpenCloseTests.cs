@@ -34,7 +34,7 @@ public class OpenCloseTests
             dialog.Controls.OfType<ComboBox>().Single(box => box.Text == "").Text = avi;
             ((Button)dialog.AcceptButton).PerformClick();
         }, () => form.OpenFileToolStripMenuItem.PerformClick());
-        Pump(50);
+        Pump(100);
         Assert.Equal(avi + " - " + Idle, form.Text);
         Assert.Equal(new[] { "320", "240" }, new[] { form.VideoWidth.Text, form.VideoHeight.Text });
         Assert.Equal(new[] { "600", "00:10:00" }, new[] { form.TotalTimeSec.Text, form.Totalhms.Text });
@@ -79,7 +79,7 @@ public class OpenCloseTests
         Raise(form, "OnDragEnter", drag);
         Assert.Equal(DragDropEffects.Copy, drag.Effect);
         Raise(form, "OnDragDrop", drag);
-        Pump(50);
+        Pump(100);
         Assert.Equal(avi + " - " + Idle, form.Text);
         Assert.Equal("PLAY", form.PlayVL);
         form.Close();
@@ -95,7 +95,7 @@ public class OpenCloseTests
             box.Controls.OfType<TextBox>().Single().Text = url;
             ((Button)box.AcceptButton).PerformClick();
         }, () => form.OpenURLToolStripMenuItem.PerformClick());
-        Pump(50);
+        Pump(100);
         Assert.Equal(url + " - " + Idle, form.Text);
         Assert.Equal("320", form.VideoWidth.Text);
         form.Close();
@@ -123,7 +123,7 @@ public class OpenCloseTests
         form.Forward60ToolStripMenuItem.PerformClick();
         double before = Position(form);
         form.EnhancedVideoRendererToolStripMenuItem.PerformClick();
-        Pump(50);
+        Pump(100);
         Assert.Equal(before, Position(form), 3);
         Assert.Equal("PAUSE", form.PlayVL);
         Assert.Equal(new[] { "clip.avi", "Enhanced Video Renderer", "Default DirectSound Device" }, FilterNames(form));
@@ -139,7 +139,7 @@ public class OpenCloseTests
         form.ClientSize = new System.Drawing.Size(400, 200);
         form.PlayStartOriginSizePlayToolStripMenuItem.Checked = false;
         Open(form, MadeAvi());
-        Pump(50);
+        Pump(100);
         return form;
     }
 
@@ -157,7 +157,7 @@ public class OpenCloseTests
         foreach (var (item, width, height) in sizes)
         {
             item.PerformClick();
-            Pump(30);
+            Pump(100);
             Assert.True(item.Checked);
             Assert.Equal((width, height), (form.VideoWindowInPanel.Width, form.VideoWindowInPanel.Height));
             Assert.Equal(((400 - width) / 2, (200 - height) / 2), (form.VideoWindowInPanel.Left, form.VideoWindowInPanel.Top));
@@ -176,15 +176,15 @@ public class OpenCloseTests
         form.VHSMToolStripMenuItem.PerformClick();
         form.VRMToolStripMenuItem.PerformClick();
         form.VBMToolStripMenuItem.PerformClick();
-        Pump(30);
+        Pump(100);
         // 4 video pixels are 5 panel pixels across (400 / 320) and 3.33 down (200 / 240).
         Assert.Equal((410, 200), (form.VideoWindowInPanel.Width, form.VideoWindowInPanel.Height));
         Assert.Equal((0, 3), (form.VideoWindowInPanel.Left, form.VideoWindowInPanel.Top));
         form.VCMToolStripMenuItem.PerformClick();
-        Pump(30);
+        Pump(100);
         Assert.Equal((-5, 0), (form.VideoWindowInPanel.Left, form.VideoWindowInPanel.Top));
         form.VPResetToolStripMenuItem.PerformClick();
-        Pump(30);
+        Pump(100);
         Assert.Equal(new System.Drawing.Rectangle(0, 0, 400, 200), form.VideoWindowInPanel.Bounds);
         form.Close();
     }

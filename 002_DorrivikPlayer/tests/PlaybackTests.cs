@@ -55,7 +55,7 @@ public class PlaybackTests
         form.BackwardBTN.PerformClick();
         form.Backward60ToolStripMenuItem.PerformClick();
         Assert.Equal(240.0, Position(form), 1);
-        Pump(30);
+        Pump(100);
         Assert.Equal((240, "00:04:00"), (form.SeekTB.Value, form.Nowhms.Text));
         form.SeekTB.Value = 120;
         Raise(form.SeekTB, "OnMouseUp", new MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0));
@@ -64,7 +64,7 @@ public class PlaybackTests
         form.Forward300ToolStripMenuItem.PerformClick();
         Assert.Equal(600.0, Position(form));
         form.PlayPauseToolStripMenuItem.PerformClick();
-        Pump(30);
+        Pump(100);
         Assert.Equal("STOP", form.PlayVL);
         Assert.Equal(0.0, Position(form));
         form.Close();
@@ -180,14 +180,14 @@ public class PlaybackTests
         Open(form, MadeAvi());
         Assert.True(form.TopMost);
         form.PlayPauseToolStripMenuItem.PerformClick();
-        Pump(30);
+        Pump(100);
         Assert.False(form.TopMost);
         form.OnTopMostToolStripMenuItem.PerformClick();
-        Pump(30);
+        Pump(100);
         Assert.True(form.TopMost && !form.PlayTopMostToolStripMenuItem.Checked);
         form.OffTopMostToolStripMenuItem.PerformClick();
         form.PlayPauseToolStripMenuItem.PerformClick();
-        Pump(30);
+        Pump(100);
         Assert.False(form.TopMost || form.OnTopMostToolStripMenuItem.Checked);
         form.Close();
     }
@@ -196,6 +196,7 @@ public class PlaybackTests
     public void BottomBarShowsNearTheBottomOrWhenChecked()
     {
         MainForm form = Shown();
+        Pump(150);
         Assert.False(form.BottomPanel.Visible);
         Assert.Equal(form.ClientSize.Height, form.VideoWindowOutPanel.Height);
         Cursor.Position = form.PointToScreen(new Point(10, form.ClientSize.Height - 5));

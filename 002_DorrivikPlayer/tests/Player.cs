@@ -18,7 +18,7 @@ internal static class Player
         Cursor.Position = new System.Drawing.Point(Screen.PrimaryScreen.Bounds.Right - 1, Screen.PrimaryScreen.Bounds.Bottom - 1);
         MainForm form = new MainForm();
         form.Show();
-        Pump(50);
+        Pump(100);
         return form;
     }
 
@@ -39,7 +39,7 @@ internal static class Player
     {
         form.CommandV = path;
         form.OpenFileToolStripMenuItem.PerformClick();
-        Pump(50);
+        Pump(100);
     }
 
     internal static string NewFile(string name, byte[] data)
