@@ -66,21 +66,13 @@ Public Class SettingsWindowTests
         CType(dialog.AcceptButton, Button).PerformClick()
     End Sub
 
-    <Fact>
-    Public Sub StyleOptionsShowInTheStyleLine()
-        Dim f As SymeBex.MainForm = ShownMainForm()
-        Dim alignments As New List(Of String)
-        For Each radio As RadioButton In {f.LBRadio, f.CBRadio, f.RBRadio, f.LTRadio, f.CTRadio, f.RTRadio, f.LMRadio, f.CMRadio, f.RMRadio}
-            radio.Checked = True
-            alignments.Add(f.Alignment변수.Text)
-        Next
-        Assert.Equal({"1", "2", "3", "5", "6", "7", "9", "10", "11"}, alignments)
+    ''' <summary>Sets every option away from its default, as a user would in the window.</summary>
+    Private Shared Sub ChangeEveryOption(ByVal f As SymeBex.MainForm)
         f.폰트콤보.Text = "Arial"
-        f.사이즈콤보.Text = "30"
+        f.사이즈콤보.Text = "31"
         f.굵게체크.Checked = False
         f.기울임체크.Checked = True
-        Assert.True(f.미리보기박스.Font.Italic And Not f.미리보기박스.Font.Bold)
-        f.Encoding변수선택.SelectedIndex = 3
+        f.Encoding변수선택.SelectedIndex = 6
         f.첫번째색상표시.BackColor = Color.Red
         f.두번째색상표시.BackColor = Color.Lime
         f.세번째색상표시.BackColor = Color.Blue
@@ -94,30 +86,28 @@ Public Class SettingsWindowTests
         f.MarginR변수.Value = 6
         f.MarginV변수1.Value = 30
         f.MarginV변수2.Value = 11
-        Assert.Equal("Style: Default,Arial,30,255,65280,16711680,16777215,0,-1,3,1.5,3.0,7,5,6,20.5,128,128", StyleLine(f))
+    End Sub
+
+    Private Const ChangedStyle As String = "Style: Default,Arial,31,255,65280,16711680,16777215,0,-1,3,1.5,3.0,7,5,6,20.5,128,134"
+
+    <Fact>
+    Public Sub StyleOptionsShowInTheStyleLine()
+        Dim f As SymeBex.MainForm = ShownMainForm()
+        Dim alignments As New List(Of String)
+        For Each radio As RadioButton In {f.LBRadio, f.CBRadio, f.RBRadio, f.LTRadio, f.CTRadio, f.RTRadio, f.LMRadio, f.CMRadio, f.RMRadio}
+            radio.Checked = True
+            alignments.Add(f.Alignment변수.Text)
+        Next
+        Assert.Equal({"1", "2", "3", "5", "6", "7", "9", "10", "11"}, alignments)
+        ChangeEveryOption(f)
+        Assert.True(f.미리보기박스.Font.Italic And Not f.미리보기박스.Font.Bold)
+        Assert.Equal(ChangedStyle, StyleLine(f))
     End Sub
 
     <Fact>
     Public Sub DefaultsButtonRestoresEveryOption()
         Dim f As SymeBex.MainForm = ShownMainForm()
-        f.폰트콤보.Text = "Arial"
-        f.사이즈콤보.Text = "9"
-        f.굵게체크.Checked = False
-        f.기울임체크.Checked = True
-        f.Encoding변수선택.SelectedIndex = 19
-        f.첫번째색상표시.BackColor = Color.Red
-        f.두번째색상표시.BackColor = Color.Red
-        f.세번째색상표시.BackColor = Color.Red
-        f.외곽선색상표시.BackColor = Color.Red
-        f.BRadio.Checked = True
-        f.투명도업다운.Value = 7
-        f.LTRadio.Checked = True
-        f.Outline변수.Value = 4
-        f.Shadow변수.Value = 4
-        f.MarginL변수.Value = 1
-        f.MarginR변수.Value = 1
-        f.MarginV변수1.Value = 1
-        f.MarginV변수2.Value = 1
+        ChangeEveryOption(f)
         f.기본값버튼.PerformClick()
         Assert.Equal("Style: Default,굴림,22,16777215,65535,0,0,-1,0,2,2.0,0.0,2,10,10,15,0,1", StyleLine(f))
     End Sub
@@ -125,26 +115,9 @@ Public Class SettingsWindowTests
     <Fact>
     Public Sub OptionsComeBackWhenTheWindowOpensAgain()
         Dim f As SymeBex.MainForm = ShownMainForm()
-        f.폰트콤보.Text = "Arial"
-        f.사이즈콤보.Text = "31"
-        f.굵게체크.Checked = False
-        f.기울임체크.Checked = True
-        f.Encoding변수선택.SelectedIndex = 6
-        f.첫번째색상표시.BackColor = Color.Red
-        f.두번째색상표시.BackColor = Color.Lime
-        f.세번째색상표시.BackColor = Color.Blue
-        f.외곽선색상표시.BackColor = Color.White
-        f.BRadio.Checked = True
-        f.투명도업다운.Value = 9
-        f.LMRadio.Checked = True
-        f.Outline변수.Value = 3
-        f.Shadow변수.Value = 1
-        f.MarginL변수.Value = 2
-        f.MarginR변수.Value = 3
-        f.MarginV변수1.Value = 4
-        f.MarginV변수2.Value = 6
+        ChangeEveryOption(f)
         f.Close()
-        Assert.Equal("Style: Default,Arial,31,255,65280,16711680,16777215,0,-1,3,3.0,1.0,9,2,3,5,9,134", StyleLine(ShownMainForm()))
+        Assert.Equal(ChangedStyle, StyleLine(ShownMainForm()))
     End Sub
 
     <Fact>
