@@ -172,9 +172,15 @@ namespace DorrivikPlayer
             this.MainForm_Resize(null, null);
         }
 
+        /// <summary>The program's name and four-part version, as the idle title shows them.</summary>
+        private static string ProgramTitle()
+        {
+            return "Dorrivik Player v" + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Major) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Minor) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Build) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Revision);
+        }
+
         private void MainForm_Load(object sender, System.EventArgs e)
         {
-            this.Text = "Dorrivik Player v" + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Major) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Minor) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Build) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Revision);
+            this.Text = MainForm.ProgramTitle();
             this.SoundTrackBar.Value = Conversions.ToInteger(this.VolVal.Text);
             this.AspectComboBox.Text = "AspectOrigin";
             this.BottomPanelH = this.BottomPanel.Height;

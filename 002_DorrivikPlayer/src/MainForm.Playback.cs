@@ -355,7 +355,7 @@ namespace DorrivikPlayer
 
         private void ProgramInfoToolStripMenuItem_Click(object sender, System.EventArgs e)
         {
-            Interaction.MsgBox("Dorrivik Player v" + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Major) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Minor) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Build) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Revision), MsgBoxStyle.Information, "프로그램 정보");
+            Interaction.MsgBox(MainForm.ProgramTitle(), MsgBoxStyle.Information, "프로그램 정보");
         }
 
         private void ExitToolStripMenuItem_Click(object sender, System.EventArgs e)
