@@ -30,6 +30,12 @@ Public Class Main
             ' and only sets a fixed window title.
             If 보이기 = "True" Then
                 '폼보이기
+                ' Mono raises Load from inside the first show, before it maps the window, and maps
+                ' it only when Load returns. The conversion below ends the process inside Load,
+                ' and Visible = True alone changes nothing, as the form already counts as visible.
+                ' Hiding it first makes the show that follows map the window.
+                Me.Visible = False
+                Me.Visible = True
             Else
                 Me.Text = "SymeBexCVTDorrivikEncoder12345"
             End If

@@ -13,7 +13,13 @@ Public Class ConversionTests
 
     <Fact>
     Public Sub CommandLineWithLogWindowConvertsAndEnds()
-        Assert.Equal({"Dialogue: Marked=0,00:00:02.00,100:00:02.00,Default,,0000,0000,0000,,shown"}, ConvertLines("<SYNC Start=2000><P Class=KRCC>shown", "True"))
+        ' Enough entries that the conversion lasts while the X server is asked about the window.
+        Dim smi As String = String.Join(vbCrLf, Enumerable.Range(1, 2000).Select(Function(i) "<SYNC Start=" & i * 1000 & "><P Class=KRCC>shown"))
+        Dim shown As Boolean = False
+        Dim lines As String() = ConvertLines(smi, "True", Sub() shown = shown OrElse WindowShown("SymeBex 변환 로그"))
+        Assert.True(shown, "the log window was not on screen while converting")
+        Assert.Equal(2000, lines.Length)
+        Assert.Equal("Dialogue: Marked=0,00:00:01.00,00:00:02.00,Default,,0000,0000,0000,,shown", lines(0))
     End Sub
 
     <Fact>

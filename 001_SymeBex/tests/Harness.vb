@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Runtime.InteropServices
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -13,22 +14,80 @@ Friend Module Harness
         Return folder
     End Function
 
-    ''' <summary>Starts SymeBex.exe with the command line another program passes it.</summary>
-    Friend Function RunSymeBex(ByVal argument As String) As Integer
+    ''' <summary>
+    ''' Starts SymeBex.exe with the command line another program passes it, calling whileRunning
+    ''' every 50 ms until it ends.
+    ''' </summary>
+    Friend Function RunSymeBex(ByVal argument As String, Optional ByVal whileRunning As Action = Nothing) As Integer
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SymeBex.exe") & """ """ & argument & """")
         start.UseShellExecute = False
+        Dim watch As Stopwatch = Stopwatch.StartNew()
         Using p As Process = Process.Start(start)
-            Assert.True(p.WaitForExit(60000), "SymeBex did not end")
+            Do Until p.WaitForExit(50) OrElse watch.ElapsedMilliseconds > 60000
+                If whileRunning IsNot Nothing Then whileRunning()
+            Loop
+            Assert.True(p.HasExited, "SymeBex did not end")
             Return p.ExitCode
         End Using
     End Function
 
     ''' <summary>Converts the SAMI text from a command line and returns the Dialogue lines.</summary>
-    Friend Function ConvertLines(ByVal smi As String, Optional ByVal show As String = "False") As String()
+    Friend Function ConvertLines(ByVal smi As String, Optional ByVal show As String = "False", Optional ByVal whileRunning As Action = Nothing) As String()
         Dim folder As String = NewFolder()
         File.WriteAllText(Path.Combine(folder, "in.smi"), smi)
-        Assert.Equal(0, RunSymeBex(Path.Combine(folder, "in.smi") & "|" & Path.Combine(folder, "out.ssa") & "|" & show))
+        Assert.Equal(0, RunSymeBex(Path.Combine(folder, "in.smi") & "|" & Path.Combine(folder, "out.ssa") & "|" & show, whileRunning))
         Return File.ReadAllText(Path.Combine(folder, "out.ssa"), System.Text.Encoding.Unicode).Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    Private Declare Function XOpenDisplay Lib "libX11" (ByVal name As IntPtr) As IntPtr
+    Private Declare Function XCloseDisplay Lib "libX11" (ByVal display As IntPtr) As Integer
+    Private Declare Function XGrabServer Lib "libX11" (ByVal display As IntPtr) As Integer
+    Private Declare Function XDefaultRootWindow Lib "libX11" (ByVal display As IntPtr) As IntPtr
+    Private Declare Function XQueryTree Lib "libX11" (ByVal display As IntPtr, ByVal window As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef count As Integer) As Integer
+    Private Declare Function XFetchName Lib "libX11" (ByVal display As IntPtr, ByVal window As IntPtr, ByRef name As IntPtr) As Integer
+    Private Declare Function XGetWindowAttributes Lib "libX11" (ByVal display As IntPtr, ByVal window As IntPtr, ByVal attributes As IntPtr) As Integer
+    Private Declare Function XFree Lib "libX11" (ByVal data As IntPtr) As Integer
+
+    ''' <summary>
+    ''' Whether the X server shows a window with this title. The server is grabbed while its
+    ''' tree is read, so that no window goes away in between; closing the connection frees it.
+    ''' </summary>
+    Friend Function WindowShown(ByVal title As String) As Boolean
+        Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
+        Try
+            XGrabServer(display)
+            Return WindowShown(display, XDefaultRootWindow(display), title)
+        Finally
+            XCloseDisplay(display)
+        End Try
+    End Function
+
+    Private Function WindowShown(ByVal display As IntPtr, ByVal window As IntPtr, ByVal title As String) As Boolean
+        Dim name As IntPtr
+        If XFetchName(display, window, name) <> 0 Then
+            ' Mono stores the title as UTF-8, which is also how it reads an ANSI string.
+            Dim found As Boolean = Marshal.PtrToStringAnsi(name) = title
+            XFree(name)
+            If found Then
+                Dim attributes As IntPtr = Marshal.AllocHGlobal(256)
+                XGetWindowAttributes(display, window, attributes)
+                ' map_state is at byte 92 of Xlib's XWindowAttributes on 64-bit; 2 is IsViewable.
+                found = Marshal.ReadInt32(attributes, 92) = 2
+                Marshal.FreeHGlobal(attributes)
+                Return found
+            End If
+        End If
+        Dim root, parent, children As IntPtr
+        Dim count As Integer
+        If XQueryTree(display, window, root, parent, children, count) = 0 Then Return False
+        Try
+            For i As Integer = 0 To count - 1
+                If WindowShown(display, Marshal.ReadIntPtr(children, i * IntPtr.Size), title) Then Return True
+            Next
+            Return False
+        Finally
+            If children <> IntPtr.Zero Then XFree(children)
+        End Try
     End Function
 
     ''' <summary>Runs the action while a timer hands the next other window that opens to answer.</summary>
