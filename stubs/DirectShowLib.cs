@@ -5,37 +5,28 @@ using System.Runtime.InteropServices;
 
 namespace DirectShowLib
 {
-    public enum OABool { False = 0, True = -1 }
+    public enum OABool { False = 0 }
 
     [Flags]
-    public enum WindowStyle { Child = 0x40000000, ClipSiblings = 0x04000000, ClipChildren = 0x02000000 }
+    public enum WindowStyle { Child = 0x40000000, ClipSiblings = 0x04000000 }
 
     [Flags]
-    public enum AMSeekingSeekingFlags { NoPositioning = 0, AbsolutePositioning = 1, RelativePositioning = 2, PositioningBitsMask = 3 }
+    public enum AMSeekingSeekingFlags { AbsolutePositioning = 1 }
 
     public enum FilterState { Stopped = 0, Paused = 1, Running = 2 }
 
-    public enum VMRMode { Windowed = 1, Windowless = 2 }
+    public enum VMRMode { Windowless = 2 }
 
-    public enum VMR9Mode { Windowed = 1, Windowless = 2 }
+    public enum VMR9Mode { Windowless = 2 }
 
     public struct FilterInfo
     {
         public string achName;
-        public IFilterGraph pGraph;
     }
 
     public class DsRect
     {
-        public int left, top, right, bottom;
-
-        public DsRect(int left, int top, int right, int bottom)
-        {
-            this.left = left;
-            this.top = top;
-            this.right = right;
-            this.bottom = bottom;
-        }
+        public DsRect(int left, int top, int right, int bottom) { }
     }
 
     public static class DsError

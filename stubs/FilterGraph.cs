@@ -138,12 +138,7 @@ namespace DirectShowLib
 
         public int SetNotifyWindow(IntPtr hwnd, int lMsg, IntPtr lInstanceData) => S_OK;
 
-        public int SetPositions(long pCurrent, AMSeekingSeekingFlags dwCurrentFlags, object pStop, AMSeekingSeekingFlags dwStopFlags)
-        {
-            if ((dwCurrentFlags & AMSeekingSeekingFlags.PositioningBitsMask) != AMSeekingSeekingFlags.AbsolutePositioning)
-                return S_OK;
-            return put_CurrentPosition(pCurrent / 10000000.0);
-        }
+        public int SetPositions(long pCurrent, AMSeekingSeekingFlags dwCurrentFlags, object pStop, AMSeekingSeekingFlags dwStopFlags) => put_CurrentPosition(pCurrent / 10000000.0);
 
         public int get_Duration(out double plength)
         {

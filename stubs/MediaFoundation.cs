@@ -24,15 +24,7 @@ namespace MediaFoundation.Misc
 
     public class MFRect
     {
-        public int left, top, right, bottom;
-
-        public MFRect(int left, int top, int right, int bottom)
-        {
-            this.left = left;
-            this.top = top;
-            this.right = right;
-            this.bottom = bottom;
-        }
+        public MFRect(int left, int top, int right, int bottom) { }
     }
 }
 
@@ -40,10 +32,7 @@ namespace MediaFoundation.EVR
 {
     using MediaFoundation.Misc;
 
-    public class MFVideoNormalizedRect
-    {
-        public float left, top, right, bottom;
-    }
+    public class MFVideoNormalizedRect { }
 
     public interface IMFVideoDisplayControl
     {

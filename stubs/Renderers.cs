@@ -21,7 +21,7 @@ namespace DirectShowLib
 
         public int QueryFilterInfo(out FilterInfo pInfo)
         {
-            pInfo = new FilterInfo { achName = name, pGraph = Graph };
+            pInfo = new FilterInfo { achName = name };
             return FilterGraph.S_OK;
         }
 

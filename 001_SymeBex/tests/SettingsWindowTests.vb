@@ -26,9 +26,10 @@ Public Class SettingsWindowTests
     Public Sub StartWithAnEmptyPathKeepsTheWindow()
         Dim f As SymeBex.MainForm = ShownMainForm()
         Dim folder As String = NewFolder()
-        Dim captions As New List(Of String)
+        Dim messages As New List(Of String)
+        ' Mono's message box keeps its text in the msgbox_text field.
         Dim answer As Action(Of Form) = Sub(box)
-                                            captions.Add(box.GetType().Name)
+                                            messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)))
                                             box.Close()
                                         End Sub
         f.SSA경로.Text = Path.Combine(folder, "out.ssa")
@@ -37,7 +38,7 @@ Public Class SettingsWindowTests
         f.SMI경로.Text = Path.Combine(folder, "in.smi")
         f.SSA경로.Text = ""
         AnswerNextWindow(answer, Sub() f.시작버튼.PerformClick())
-        Assert.Equal({"MessageBoxForm", "MessageBoxForm"}, captions)
+        Assert.Equal({"SMI 파일을 선택해주세요.", "SSA 파일이 저장될곳을 지정해주세요."}, messages)
         Assert.False(f.IsDisposed)
         Assert.False(File.Exists(Path.Combine(folder, "out.ssa")))
         f.Close()

@@ -430,7 +430,7 @@ namespace DorrivikPlayer
                 }
                 // The title becomes the file name after the last backslash, followed by the
                 // four-part assembly version.
-                this.Text = Strings.Mid(this.OpenFileDialog1.FileName, checked(Strings.InStrRev(this.OpenFileDialog1.FileName, "\\", -1, Microsoft.VisualBasic.CompareMethod.Binary) + 1)) + " - " + MainForm.ProgramTitle();
+                this.Text = Strings.Mid(this.OpenFileDialog1.FileName, checked(Strings.InStrRev(this.OpenFileDialog1.FileName, "\\", -1, Microsoft.VisualBasic.CompareMethod.Binary) + 1)) + " - Dorrivik Player v" + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Major) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Minor) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Build) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Revision);
                 if (!this.MuteToolStripMenuItem.Checked)
                 {
                     this.VolVal.Text = Conversions.ToString(this.SoundTrackBar.Value);
@@ -527,7 +527,7 @@ namespace DorrivikPlayer
                 global::Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex);
                 this.NowTimeSecV = 0.0;
                 this.CloseDirectShowMediaFoundation();
-                this.Text = MainForm.ProgramTitle();
+                this.Text = "Dorrivik Player v" + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Major) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Minor) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Build) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Revision);
                 this.VideoWindowInPanel.Width = this.VideoWindowOutPanel.Width;
                 this.VideoWindowInPanel.Height = this.VideoWindowOutPanel.Height;
                 this.DMVideoWindow.Width = this.VideoWindowInPanel.Width;
@@ -552,7 +552,7 @@ namespace DorrivikPlayer
                 return;
             if (this.OpenVL)
                 this.CloseDirectShowMediaFoundation();
-            this.Text = MainForm.ProgramTitle();
+            this.Text = "Dorrivik Player v" + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Major) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Minor) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Build) + "." + Conversions.ToString(global::DorrivikPlayer.My.MyProject.Application.Info.Version.Revision);
             this.VideoWindowInPanel.Width = this.VideoWindowOutPanel.Width;
             this.VideoWindowInPanel.Height = this.VideoWindowOutPanel.Height;
             this.DMVideoWindow.Width = this.VideoWindowInPanel.Width;

@@ -150,8 +150,9 @@ namespace DorrivikPlayer
 
         /// <summary>
         /// Makes the video area the video size times the item's factor: 0.5x, 1.5x and 2.0x share
-        /// this, and a call with no sender (as after an open) is 1.0x. The window leaves full screen
-        /// and the maximised state for it; the bottom bar keeps its room below the video.
+        /// this, and a call with no sender (as after an open) is 1.0x. It does nothing in full screen
+        /// or with no video size known; otherwise the window leaves the maximised state for it, and
+        /// the bottom bar keeps its room below the video.
         /// </summary>
         private void NormalSizeToolStripMenuItem_Click(object sender, System.EventArgs e)
         {
@@ -207,8 +208,6 @@ namespace DorrivikPlayer
         private void MainForm_DragDrop(object sender, DragEventArgs e)
         {
             string[] files = e.Data.GetData(DataFormats.FileDrop) as string[];
-            if (files == null || files.Length == 0)
-                return;
             this.DragDropV = files[0];
             this.OpenFileToolStripMenuItem_Click(null, null);
         }
@@ -284,7 +283,7 @@ namespace DorrivikPlayer
             string height = Conversions.ToString(this.DMVideoWindow.Height);
             string x = Conversions.ToString(this.VideoWindowInPanel.Left);
             string y = Conversions.ToString(this.VideoWindowInPanel.Top);
-            if (width == this.RzWidth && height == this.RzHeight && x == this.RzX && y == this.RzY)
+            if (Operators.CompareString(width, this.RzWidth, false) == 0 && Operators.CompareString(height, this.RzHeight, false) == 0 && Operators.CompareString(x, this.RzX, false) == 0 && Operators.CompareString(y, this.RzY, false) == 0)
                 return;
             this.RzWidth = width;
             this.RzHeight = height;

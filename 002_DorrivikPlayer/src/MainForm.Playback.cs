@@ -344,7 +344,7 @@ namespace DorrivikPlayer
             try
             {
                 MainForm.ReleaseCapture();
-                MainForm.SendMessage(this.Handle.ToInt32(), WM_NCLBUTTONDOWN, HTCAPTION, 0L);
+                MainForm.SendMessage(this.Handle.ToInt32(), MainForm.WM_NCLBUTTONDOWN, MainForm.HTCAPTION, 0L);
             }
             catch (System.Exception ex)
             {

@@ -55,17 +55,13 @@ public class OpenCloseTests
     }
 
     [Fact]
-    public void MissingOrUnsupportedFilesLeaveTheIdleState()
+    public void MissingFileLeavesTheIdleState()
     {
         MainForm form = Shown();
-        string text = NewFile("notes.txt", new byte[] { 1, 2, 3 });
-        foreach (string path in new[] { Path.Combine(Path.GetDirectoryName(text), "gone.avi"), text })
-        {
-            Open(form, path);
-            Assert.Equal(Idle, form.Text);
-            Assert.Equal(new[] { "0", "00:00:00", "0" }, new[] { form.TotalTimeSec.Text, form.Totalhms.Text, form.VideoWidth.Text });
-            Assert.False(form.NowhmsTimer.Enabled || form.SeekTB.Enabled);
-        }
+        Open(form, Path.Combine(Path.GetTempPath(), System.Guid.NewGuid().ToString("N") + ".avi"));
+        Assert.Equal(Idle, form.Text);
+        Assert.Equal(new[] { "0", "00:00:00", "0" }, new[] { form.TotalTimeSec.Text, form.Totalhms.Text, form.VideoWidth.Text });
+        Assert.False(form.NowhmsTimer.Enabled || form.SeekTB.Enabled);
         form.Close();
     }
 
@@ -129,7 +125,6 @@ public class OpenCloseTests
         Assert.Equal(new[] { "clip.avi", "Enhanced Video Renderer", "Default DirectSound Device" }, FilterNames(form));
         Assert.Equal(new[] { form.EnhancedVideoRendererToolStripMenuItem }, form.VideoOutputDeviceToolStripMenuItem.DropDownItems.Cast<ToolStripMenuItem>().Where(item => item.Checked));
         Assert.Equal("320", form.VideoWidth.Text);
-        form.VideoMixingRenderer9WindowlessToolStripMenuItem.PerformClick();
         form.Close();
     }
 

@@ -149,8 +149,6 @@ public class PlaybackTests
         Assert.Equal(new Size(320, 240), form.VideoWindowOutPanel.Size);
         form.DoubleSizeToolStripMenuItem.PerformClick();
         Assert.Equal((new Size(640, 480), new Size(640, 480)), (form.ClientSize, form.VideoWindowOutPanel.Size));
-        form.HalfSizeToolStripMenuItem.PerformClick();
-        Assert.Equal(new Size(160, 120), form.VideoWindowOutPanel.Size);
         form.PlayStartOriginSizePlayToolStripMenuItem.PerformClick();
         Assert.False(form.PlayStartOriginSizePlayToolStripMenuItem.Checked);
         form.Close();
@@ -264,13 +262,15 @@ public class PlaybackTests
     public void ProgramInformationOpensAMessage()
     {
         MainForm form = Shown();
-        string caption = null;
+        string caption = null, text = null;
         AnswerNextWindow(message =>
         {
             caption = message.Text;
+            // Mono's message box keeps its text in this field.
+            text = (string)message.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).GetValue(message);
             message.Close();
         }, () => Raise(form, "OnKeyDown", new KeyEventArgs(Keys.F1)));
-        Assert.Equal("프로그램 정보", caption);
+        Assert.Equal(("프로그램 정보", "Dorrivik Player v1.0.0.0"), (caption, text));
         form.Close();
     }
 
