@@ -14,10 +14,7 @@ Friend Module Harness
         Return folder
     End Function
 
-    ''' <summary>
-    ''' Starts SymeBex.exe with the command line another program passes it, calling whileRunning
-    ''' every 50 ms until it ends.
-    ''' </summary>
+    ''' <summary>Starts SymeBex.exe with the command line another program passes it; whileRunning is called until it ends.</summary>
     Friend Function RunSymeBex(ByVal argument As String, Optional ByVal whileRunning As Action = Nothing) As Integer
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SymeBex.exe") & """ """ & argument & """")
         start.UseShellExecute = False
@@ -49,45 +46,30 @@ Friend Module Harness
     Private Declare Function XFree Lib "libX11" (ByVal data As IntPtr) As Integer
 
     ''' <summary>
-    ''' Whether the X server shows a window with this title. The server is grabbed while its
-    ''' tree is read, so that no window goes away in between; closing the connection frees it.
+    ''' Whether the X server shows a top-level window with this title (under xvfb-run no window
+    ''' manager reparents it). The server is grabbed so that none goes away meanwhile.
     ''' </summary>
     Friend Function WindowShown(ByVal title As String) As Boolean
         Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
-        Try
-            XGrabServer(display)
-            Return WindowShown(display, XDefaultRootWindow(display), title)
-        Finally
-            XCloseDisplay(display)
-        End Try
-    End Function
-
-    Private Function WindowShown(ByVal display As IntPtr, ByVal window As IntPtr, ByVal title As String) As Boolean
-        Dim name As IntPtr
-        If XFetchName(display, window, name) <> 0 Then
-            ' Mono stores the title as UTF-8, which is also how it reads an ANSI string.
-            Dim found As Boolean = Marshal.PtrToStringAnsi(name) = title
-            XFree(name)
-            If found Then
-                Dim attributes As IntPtr = Marshal.AllocHGlobal(256)
-                XGetWindowAttributes(display, window, attributes)
-                ' map_state is at byte 92 of Xlib's XWindowAttributes on 64-bit; 2 is IsViewable.
-                found = Marshal.ReadInt32(attributes, 92) = 2
-                Marshal.FreeHGlobal(attributes)
-                Return found
-            End If
-        End If
-        Dim root, parent, children As IntPtr
+        Dim root, parent, children, name As IntPtr
         Dim count As Integer
-        If XQueryTree(display, window, root, parent, children, count) = 0 Then Return False
-        Try
-            For i As Integer = 0 To count - 1
-                If WindowShown(display, Marshal.ReadIntPtr(children, i * IntPtr.Size), title) Then Return True
-            Next
-            Return False
-        Finally
-            If children <> IntPtr.Zero Then XFree(children)
-        End Try
+        Dim shown As Boolean
+        Dim attributes As IntPtr = Marshal.AllocHGlobal(256)
+        XGrabServer(display)
+        XQueryTree(display, XDefaultRootWindow(display), root, parent, children, count)
+        For i As Integer = 0 To count - 1
+            Dim window As IntPtr = Marshal.ReadIntPtr(children, i * IntPtr.Size)
+            If XFetchName(display, window, name) <> 0 Then
+                ' Mono stores the title as UTF-8, which is also how it reads an ANSI string. map_state
+                ' is at byte 92 of Xlib's XWindowAttributes on 64-bit; 2 is IsViewable.
+                If Marshal.PtrToStringAnsi(name) = title AndAlso XGetWindowAttributes(display, window, attributes) <> 0 Then shown = shown OrElse Marshal.ReadInt32(attributes, 92) = 2
+                XFree(name)
+            End If
+        Next
+        XFree(children)
+        XCloseDisplay(display)
+        Marshal.FreeHGlobal(attributes)
+        Return shown
     End Function
 
     ''' <summary>Runs the action while a timer hands the next other window that opens to answer.</summary>

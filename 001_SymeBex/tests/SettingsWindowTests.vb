@@ -27,7 +27,6 @@ Public Class SettingsWindowTests
         Dim f As SymeBex.MainForm = ShownMainForm()
         Dim folder As String = NewFolder()
         Dim messages As New List(Of String)
-        ' Mono's message box keeps its text in the msgbox_text field.
         Dim answer As Action(Of Form) = Sub(box)
                                             messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)))
                                             box.Close()

@@ -1,4 +1,5 @@
 using System.Drawing;
+using System.Reflection;
 using System.Windows.Forms;
 using DirectShowLib;
 using DorrivikPlayer;
@@ -266,8 +267,7 @@ public class PlaybackTests
         AnswerNextWindow(message =>
         {
             caption = message.Text;
-            // Mono's message box keeps its text in this field.
-            text = (string)message.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).GetValue(message);
+            text = (string)message.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(message);
             message.Close();
         }, () => Raise(form, "OnKeyDown", new KeyEventArgs(Keys.F1)));
         Assert.Equal(("프로그램 정보", "Dorrivik Player v1.0.0.0"), (caption, text));
