@@ -13,7 +13,7 @@ Public Class ConversionTests
 
     <Fact>
     Public Sub CommandLineWithLogWindowConvertsAndEnds()
-        ' Enough entries to keep the conversion going while the X server is asked.
+        ' Long enough to ask the X server during the conversion.
         Dim smi As String = String.Join(vbCrLf, Enumerable.Range(1, 2000).Select(Function(i) "<SYNC Start=" & i * 1000 & "><P Class=KRCC>shown"))
         Dim shown As Boolean = False
         Dim lines As String() = ConvertLines(smi, "True", Sub() shown = shown OrElse WindowShown("SymeBex 변환 로그"))
