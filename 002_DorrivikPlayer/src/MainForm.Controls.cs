@@ -217,12 +217,12 @@ namespace DorrivikPlayer
             {
                 if (this._ForwardBTN != null)
                 {
-                    this._ForwardBTN.Click -= this.ForwardBTN_Click;
+                    this._ForwardBTN.Click -= this.Forward10ToolStripMenuItem_Click;
                 }
                 this._ForwardBTN = value;
                 if (this._ForwardBTN != null)
                 {
-                    this._ForwardBTN.Click += this.ForwardBTN_Click;
+                    this._ForwardBTN.Click += this.Forward10ToolStripMenuItem_Click;
                 }
             }
         }
@@ -235,12 +235,12 @@ namespace DorrivikPlayer
             {
                 if (this._BackwardBTN != null)
                 {
-                    this._BackwardBTN.Click -= this.BackwardBTN_Click;
+                    this._BackwardBTN.Click -= this.Backward10ToolStripMenuItem_Click;
                 }
                 this._BackwardBTN = value;
                 if (this._BackwardBTN != null)
                 {
-                    this._BackwardBTN.Click += this.BackwardBTN_Click;
+                    this._BackwardBTN.Click += this.Backward10ToolStripMenuItem_Click;
                 }
             }
         }

@@ -143,16 +143,6 @@ namespace DorrivikPlayer
             this.SeekBy(300.0);
         }
 
-        private void BackwardBTN_Click(object sender, System.EventArgs e)
-        {
-            this.SeekBy(-10.0);
-        }
-
-        private void ForwardBTN_Click(object sender, System.EventArgs e)
-        {
-            this.SeekBy(10.0);
-        }
-
         /// <summary>While the thumb is held the bar stops following the position; on release it seeks there.</summary>
         private void SeekTB_MouseDown(object sender, MouseEventArgs e)
         {
