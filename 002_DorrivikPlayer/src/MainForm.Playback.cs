@@ -285,7 +285,6 @@ namespace DorrivikPlayer
             System.Drawing.Point pointer = this.PointToClient(Cursor.Position);
             bool near = this.ClientRectangle.Contains(pointer) && pointer.Y >= this.ClientSize.Height - this.BottomPanelH;
             this.BottomPanel.Visible = always || near;
-            this.BottomPanelTemp = !this.BottomPanel.Visible;
             int height = Math.Max(this.ClientSize.Height - (this.BottomPanel.Visible ? checked((int)Math.Round(this.BottomPanelH)) : 0), 0);
             if (this.VideoWindowOutPanel.Height == height && this.VideoWindowOutPanel.Width == this.ClientSize.Width)
                 return;
