@@ -6,7 +6,7 @@ Public Class SettingsWindowTests
     Public Sub StartWritesHeaderThenConversionAppendsDialogue()
         Dim f As SymeBex.MainForm = ShownMainForm()
         f.기본값버튼.PerformClick()
-        Dim styleText As String = StyleLine(f)
+        StyleLine(f)
         Assert.True(f.IsDisposed)
         Assert.Equal(f.SMI경로.Text, SymeBex.My.MyProject.Forms.Main.InPutS)
         Assert.Equal(f.SSA경로.Text, SymeBex.My.MyProject.Forms.Main.OutputS)
