@@ -75,6 +75,11 @@ Public Class Main
 
         ' The input is read in the system's default ANSI code page.
         MyStream = New System.IO.StreamReader(InPutS, System.Text.Encoding.Default)
+        ' An input that cannot be opened ends the program without writing the output.
+        If MyStream Is Nothing Then
+            If 완료메세지보여질여부 = True Then MsgBox(Err.Description)
+            End
+        End If
         line = MyStream.ReadLine()
         Do Until line Is Nothing
             If (InStr(1, line, "<p class=", vbTextCompare) <> 0) Then
@@ -229,13 +234,14 @@ Public Class Main
                         If InStr(1, 변환후값, "color=", vbTextCompare) <> 0 Then
                             변환후값 = Strings.Left(변환후값, InStr(1, 변환후값, "color=", vbTextCompare) - 1)
                         End If
-                        ' Replace removes every space in the value, not only the leading one.
+                        ' Spaces are trimmed from the ends only, so a face such as "Arial Black"
+                        ' still matches the tag.
                         Do While Strings.Left(변환후값, 1) = " "
-                            변환후값 = Replace(변환후값, Strings.Left(변환후값, 1), "", 1, -1, vbBinaryCompare)
+                            변환후값 = Mid(변환후값, 2)
                             Application.DoEvents()
                         Loop
                         Do While Strings.Right(변환후값, 1) = " "
-                            변환후값 = Replace(변환후값, Strings.Right(변환후값, 1), "", 1, -1, vbBinaryCompare)
+                            변환후값 = Strings.Left(변환후값, Len(변환후값) - 1)
                             Application.DoEvents()
                         Loop
                         ' When size= or color= is also present, only "face=value" is cut. That

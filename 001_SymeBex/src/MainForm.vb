@@ -155,7 +155,7 @@ Public Class MainForm
     ''' </summary>
     Private Sub OGRadio_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OGRadio.CheckedChanged
         If OGRadio.Checked = True Then
-            BorderStyle변수.Text = "2"
+            BorderStyle변수.Text = "1"
         End If
     End Sub
 

@@ -17,7 +17,7 @@ Public Class SettingsWindowTests
         Assert.Equal("[Script Info]", lines(0))
         Assert.Equal({"ScriptType: v4.00", "", "[V4 Styles]"}, lines.Skip(styles - 2).Take(3))
         Assert.Equal({"Format: Name, Fontname, Fontsize, PrimaryColour, SecondaryColour, TertiaryColour, BackColour, Bold, Italic, BorderStyle, Outline, Shadow, Alignment, MarginL, MarginR, MarginV, AlphaLevel, Encoding",
-                      "Style: Default,굴림,22,16777215,65535,0,0,-1,0,2,2.0,0.0,2,10,10,15,0,1", "", "[Events]",
+                      "Style: Default,굴림,22,16777215,65535,0,0,-1,0,1,2.0,0.0,2,10,10,15,0,1", "", "[Events]",
                       "Format: Marked, Start, End, Style, Name, MarginL, MarginR, MarginV, Effect, Text",
                       "Dialogue: Marked=0,00:00:01.00,100:00:01.00,Default,,0000,0000,0000,,hi"}, lines.Skip(styles + 1))
     End Sub
@@ -107,7 +107,7 @@ Public Class SettingsWindowTests
         Dim f As SymeBex.MainForm = ShownMainForm()
         ChangeEveryOption(f)
         f.기본값버튼.PerformClick()
-        Assert.Equal("Style: Default,굴림,22,16777215,65535,0,0,-1,0,2,2.0,0.0,2,10,10,15,0,1", StyleLine(f))
+        Assert.Equal("Style: Default,굴림,22,16777215,65535,0,0,-1,0,1,2.0,0.0,2,10,10,15,0,1", StyleLine(f))
     End Sub
 
     <Fact>
