@@ -270,9 +270,9 @@ namespace DorrivikPlayer
 
             try
             {
-                global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.MediaControl);
                 int num3 = this.MediaControl.StopWhenReady();
                 global::DirectShowLib.DsError.ThrowExceptionForHR(num3);
+                global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.MediaControl);
                 MediaControl = null;
             }
             catch (System.Exception ex)
@@ -283,9 +283,9 @@ namespace DorrivikPlayer
 
             try
             {
-                global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.MediaEventEx);
                 int num3 = this.MediaEventEx.SetNotifyWindow(System.IntPtr.Zero, MainForm.WM_GRAPHNOTIFY, System.IntPtr.Zero);
                 global::DirectShowLib.DsError.ThrowExceptionForHR(num3);
+                global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.MediaEventEx);
                 MediaEventEx = null;
             }
             catch (System.Exception ex)
@@ -296,9 +296,9 @@ namespace DorrivikPlayer
 
             try
             {
-                global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.VideoWindow);
                 int num3 = this.VideoWindow.put_Visible(global::DirectShowLib.OABool.False);
                 global::DirectShowLib.DsError.ThrowExceptionForHR(num3);
+                global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.VideoWindow);
                 VideoWindow = null;
             }
             catch (System.Exception ex)

@@ -333,7 +333,7 @@ namespace DorrivikPlayer
             try
             {
                 MainForm.ReleaseCapture();
-                MainForm.SendMessage(this.Handle.ToInt32(), MainForm.WM_NCLBUTTONDOWN, MainForm.HTCAPTION, 0L);
+                MainForm.SendMessage(this.Handle, MainForm.WM_NCLBUTTONDOWN, (IntPtr)MainForm.HTCAPTION, IntPtr.Zero);
             }
             catch (System.Exception ex)
             {

@@ -552,11 +552,11 @@ namespace DorrivikPlayer
         private static extern long ReleaseCapture();
 
         /// <summary>
-        /// Binds to the wide-character SendMessageW; wParam and lParam are declared 64-bit and hwnd
-        /// as int, so handles must fit in 32 bits.
+        /// Binds to the wide-character SendMessageW; hwnd, wParam, lParam and the result are
+        /// pointer-sized, as in a 32-bit or a 64-bit process.
         /// </summary>
         [DllImport("user32", EntryPoint = "SendMessageW", SetLastError = true, CharSet = CharSet.Ansi, ExactSpelling = true)]
-        private static extern long SendMessage(int hwnd, int uMgs, long wParam, long lParam);
+        private static extern IntPtr SendMessage(IntPtr hwnd, int uMgs, IntPtr wParam, IntPtr lParam);
         private bool DMRefreshV = false;
         public bool OpenVL = false;
         /// <summary>
