@@ -16,13 +16,12 @@ namespace DorrivikPlayer
         /// </summary>
         private void CloseDirectShowMediaFoundation()
         {
-            int num1 = 0;
             // The upper bound is taken once, before the loop, and item 0 is removed on every pass.
             // So each iteration removes whatever is now first until the menu is empty. With no
             // items the bound is -1 and the loop does not run.
-            int num2 = this.FilterControlToolStripMenuItem.DropDownItems.Count - 1;
-            int index = num1;
-            while (index <= num2)
+            int lastIndex = this.FilterControlToolStripMenuItem.DropDownItems.Count - 1;
+            int index = 0;
+            while (index <= lastIndex)
             {
                 this.FilterControlToolStripMenuItem.DropDownItems.RemoveAt(0);
                 checked { ++index; }
@@ -270,8 +269,8 @@ namespace DorrivikPlayer
 
             try
             {
-                int num3 = this.MediaControl.StopWhenReady();
-                global::DirectShowLib.DsError.ThrowExceptionForHR(num3);
+                int hr = this.MediaControl.StopWhenReady();
+                global::DirectShowLib.DsError.ThrowExceptionForHR(hr);
                 global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.MediaControl);
                 MediaControl = null;
             }
@@ -283,8 +282,8 @@ namespace DorrivikPlayer
 
             try
             {
-                int num3 = this.MediaEventEx.SetNotifyWindow(System.IntPtr.Zero, MainForm.WM_GRAPHNOTIFY, System.IntPtr.Zero);
-                global::DirectShowLib.DsError.ThrowExceptionForHR(num3);
+                int hr = this.MediaEventEx.SetNotifyWindow(System.IntPtr.Zero, MainForm.WM_GRAPHNOTIFY, System.IntPtr.Zero);
+                global::DirectShowLib.DsError.ThrowExceptionForHR(hr);
                 global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.MediaEventEx);
                 MediaEventEx = null;
             }
@@ -296,8 +295,8 @@ namespace DorrivikPlayer
 
             try
             {
-                int num3 = this.VideoWindow.put_Visible(global::DirectShowLib.OABool.False);
-                global::DirectShowLib.DsError.ThrowExceptionForHR(num3);
+                int hr = this.VideoWindow.put_Visible(global::DirectShowLib.OABool.False);
+                global::DirectShowLib.DsError.ThrowExceptionForHR(hr);
                 global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.VideoWindow);
                 VideoWindow = null;
             }
@@ -349,7 +348,7 @@ namespace DorrivikPlayer
                 this.OpenFileDialog1.Filter = "지원하는 파일|*.3gp;*.asf;*.avi;*.flv;*.k3g;*.mkv;*.mov;*.mp4;*.mpg;*.mpeg;*.rm;*.rmvb;*.skm;*.tp;*.ts;*.wmv;*.aac;*.ac3;*.dts;*.flac;*.m4a;*.mid;*.midi;*.mp2;*.mp3;*.ogg;*.ra;*.ram;*.wav;*.wma;|비디오 파일|*.3gp;*.asf;*.avi;*.flv;*.k3g;*.mkv;*.mov;*.mp4;*.mpg;*.mpeg;*.rm;*.rmvb;*.skm;*.tp;*.ts;*.wmv;|오디오 파일|*.aac;*.ac3;*.dts;*.flac;*.m4a;*.mid;*.midi;*.mp2;*.mp3;*.ogg;*.ra;*.ram;*.wav;*.wma;|모든 파일|*.*";
                 // A cancelled dialog leaves FileName empty, and the method then returns before any
                 // state changes.
-                int num1 = (int)this.OpenFileDialog1.ShowDialog();
+                this.OpenFileDialog1.ShowDialog();
                 if (Operators.CompareString(this.OpenFileDialog1.FileName, "", false) == 0)
                     return;
             }
@@ -371,19 +370,18 @@ namespace DorrivikPlayer
                 // Graph events are posted to the video panel as WM_GRAPHNOTIFY. The video window
                 // becomes a clipped child of the same panel and takes its mouse and keyboard
                 // messages.
-                int hr = this.MediaEventEx.SetNotifyWindow(this.DMVideoWindow.Handle, MainForm.WM_GRAPHNOTIFY, System.IntPtr.Zero);
+                this.MediaEventEx.SetNotifyWindow(this.DMVideoWindow.Handle, MainForm.WM_GRAPHNOTIFY, System.IntPtr.Zero);
                 this.VideoWindow.put_Owner(this.DMVideoWindow.Handle);
                 this.VideoWindow.put_MessageDrain(this.DMVideoWindow.Handle);
                 this.VideoWindow.put_WindowStyle(global::DirectShowLib.WindowStyle.Child | global::DirectShowLib.WindowStyle.ClipSiblings);
                 this.VideoWindow.SetWindowPosition(0, 0, this.DMVideoWindow.Width, this.DMVideoWindow.Height);
                 if (this.BasicVideo != null)
                 {
-                    global::DirectShowLib.IBasicVideo basicVideo = this.BasicVideo;
-                    int num2 = Conversions.ToInteger(this.VideoWidth.Text);
-                    int num3 = Conversions.ToInteger(this.VideoHeight.Text);
-                    int videoSize = basicVideo.GetVideoSize(out num2, out num3);
-                    this.VideoHeight.Text = Conversions.ToString(num3);
-                    this.VideoWidth.Text = Conversions.ToString(num2);
+                    int width;
+                    int height;
+                    this.BasicVideo.GetVideoSize(out width, out height);
+                    this.VideoHeight.Text = Conversions.ToString(height);
+                    this.VideoWidth.Text = Conversions.ToString(width);
                 }
                 // GetVideoSize can leave both sides at 0, for example when there is no
                 // IBasicVideo. In that case the native size is asked of whichever renderer
@@ -393,25 +391,23 @@ namespace DorrivikPlayer
                 {
                     if (this.VMRWindowlessControl != null)
                     {
-                        global::DirectShowLib.IVMRWindowlessControl windowlessControl = this.VMRWindowlessControl;
-                        int num2 = Conversions.ToInteger(this.VideoWidth.Text);
-                        int num3 = Conversions.ToInteger(this.VideoHeight.Text);
-                        int num4;
-                        int num5;
-                        int nativeVideoSize = windowlessControl.GetNativeVideoSize(out num2, out num3, out num4, out num5);
-                        this.VideoHeight.Text = Conversions.ToString(num3);
-                        this.VideoWidth.Text = Conversions.ToString(num2);
+                        int width;
+                        int height;
+                        int aspectWidth;
+                        int aspectHeight;
+                        this.VMRWindowlessControl.GetNativeVideoSize(out width, out height, out aspectWidth, out aspectHeight);
+                        this.VideoHeight.Text = Conversions.ToString(height);
+                        this.VideoWidth.Text = Conversions.ToString(width);
                     }
                     if (this.VMRWindowlessControl9 != null)
                     {
-                        global::DirectShowLib.IVMRWindowlessControl9 windowlessControl9 = this.VMRWindowlessControl9;
-                        int num2 = Conversions.ToInteger(this.VideoWidth.Text);
-                        int num3 = Conversions.ToInteger(this.VideoHeight.Text);
-                        int num4;
-                        int num5;
-                        int nativeVideoSize = windowlessControl9.GetNativeVideoSize(out num2, out num3, out num4, out num5);
-                        this.VideoHeight.Text = Conversions.ToString(num3);
-                        this.VideoWidth.Text = Conversions.ToString(num2);
+                        int width;
+                        int height;
+                        int aspectWidth;
+                        int aspectHeight;
+                        this.VMRWindowlessControl9.GetNativeVideoSize(out width, out height, out aspectWidth, out aspectHeight);
+                        this.VideoHeight.Text = Conversions.ToString(height);
+                        this.VideoWidth.Text = Conversions.ToString(width);
                     }
                     if (this.MFVideoDisplayControl != null)
                     {
@@ -438,39 +434,39 @@ namespace DorrivikPlayer
                     // fraction is squeezed into [1e-5, 1] so that log10 never sees 0. Slider 100
                     // gives 0 (full volume). Slider 50 gives 0.500005, which is about -6.02 dB, so
                     // -602. Slider 0 gives 1e-5, which is -100 dB, so -10000, the quietest value.
-                    double num1 = Conversions.ToDouble(this.VolVal.Text) / 100.0;
-                    double num2 = num1 * (1.0 - Math.Pow(10.0, -5.0));
-                    double num3 = num2 + Math.Pow(10.0, -5.0);
-                    double num4 = Math.Log10(num3) * 20.0;
-                    int Volume = checked((int)Math.Round(100.0 * num4));
-                    int num5 = this.BasicAudio.put_Volume(Volume);
+                    double fraction = Conversions.ToDouble(this.VolVal.Text) / 100.0;
+                    double scaled = fraction * (1.0 - Math.Pow(10.0, -5.0));
+                    double level = scaled + Math.Pow(10.0, -5.0);
+                    double decibels = Math.Log10(level) * 20.0;
+                    int volume = checked((int)Math.Round(100.0 * decibels));
+                    this.BasicAudio.put_Volume(volume);
                 }
                 else if (this.MuteToolStripMenuItem.Checked)
                 {
                     // -10000 is the lowest DirectShow volume, so mute is silence while the slider
                     // value is kept.
-                    int num1 = this.BasicAudio.put_Volume(-10000);
+                    this.BasicAudio.put_Volume(-10000);
                 }
                 // Balance runs from -10000 (left only) to 10000 (right only), and 0 is centred. If
                 // none of the three items is checked, the balance is left as the graph set it.
                 if (this.AllChToolStripMenuItem.Checked)
                 {
-                    int num1 = this.BasicAudio.put_Balance(0);
+                    this.BasicAudio.put_Balance(0);
                 }
                 else if (this.LeftChToolStripMenuItem.Checked)
                 {
-                    int num1 = this.BasicAudio.put_Balance(-10000);
+                    this.BasicAudio.put_Balance(-10000);
                 }
                 else if (this.RightChToolStripMenuItem.Checked)
                 {
-                    int num1 = this.BasicAudio.put_Balance(10000);
+                    this.BasicAudio.put_Balance(10000);
                 }
                 // A saved resume position in seconds is converted to 100-nanosecond units, for
                 // example 90.5 s becomes 905,000,000. Zero means start from the beginning, and
                 // then no seek is made.
                 if (this.NowTimeSecV != 0.0)
                 {
-                    int num1 = this.MediaSeeking.SetPositions(checked((long)Math.Round(this.NowTimeSecV * 10000000.0)), (global::DirectShowLib.AMSeekingSeekingFlags)Conversions.ToInteger(this.IMSdwCurrentFlags), this.IMSpStop, (global::DirectShowLib.AMSeekingSeekingFlags)Conversions.ToInteger(this.IMSdwStopFlags));
+                    this.MediaSeeking.SetPositions(checked((long)Math.Round(this.NowTimeSecV * 10000000.0)), (global::DirectShowLib.AMSeekingSeekingFlags)Conversions.ToInteger(this.IMSdwCurrentFlags), this.IMSpStop, (global::DirectShowLib.AMSeekingSeekingFlags)Conversions.ToInteger(this.IMSdwStopFlags));
                 }
                 // Once a resume seek has been made, the saved position is cleared unless the file
                 // ends in ".avs". The else branch runs only when there was no resume position, or
@@ -481,7 +477,7 @@ namespace DorrivikPlayer
                 else if (this.WindowState != System.Windows.Forms.FormWindowState.Maximized)
                 {
                     if (this.FormBorderStyle == System.Windows.Forms.FormBorderStyle.Sizable && Operators.CompareString(this.VideoWidth.Text, "0", false) != 0 && Operators.CompareString(this.VideoHeight.Text, "0", false) != 0 && this.PlayStartOriginSizePlayToolStripMenuItem.Checked)
-                        this.NormalSizeToolStripMenuItem_Click((object)null, (System.EventArgs)null);
+                        this.NormalSizeToolStripMenuItem_Click(null, null);
                 }
                 // PlayVLB can ask for a starting state of PLAY, PAUSE or STOP. It is used once and
                 // then cleared. When it is empty, playback runs. Any other text leaves the graph
@@ -490,25 +486,25 @@ namespace DorrivikPlayer
                 {
                     if (Operators.CompareString(this.PlayVLB, "PLAY", false) == 0)
                     {
-                        int num1 = this.MediaControl.Run();
-                        global::DirectShowLib.DsError.ThrowExceptionForHR(num1);
+                        int hr = this.MediaControl.Run();
+                        global::DirectShowLib.DsError.ThrowExceptionForHR(hr);
                     }
                     else if (Operators.CompareString(this.PlayVLB, "PAUSE", false) == 0)
                     {
-                        int num1 = this.MediaControl.Pause();
-                        global::DirectShowLib.DsError.ThrowExceptionForHR(num1);
+                        int hr = this.MediaControl.Pause();
+                        global::DirectShowLib.DsError.ThrowExceptionForHR(hr);
                     }
                     else if (Operators.CompareString(this.PlayVLB, "STOP", false) == 0)
                     {
-                        int num1 = this.MediaControl.Stop();
-                        global::DirectShowLib.DsError.ThrowExceptionForHR(num1);
+                        int hr = this.MediaControl.Stop();
+                        global::DirectShowLib.DsError.ThrowExceptionForHR(hr);
                     }
                     this.PlayVLB = "";
                 }
                 else
                 {
-                    int num1 = this.MediaControl.Run();
-                    global::DirectShowLib.DsError.ThrowExceptionForHR(num1);
+                    int hr = this.MediaControl.Run();
+                    global::DirectShowLib.DsError.ThrowExceptionForHR(hr);
                 }
                 // The timers and the seek bar are turned on only after the graph has reached its
                 // starting state. A failure above skips them, and the catch leaves everything
@@ -654,8 +650,8 @@ namespace DorrivikPlayer
                 // scaled from video pixels to panel pixels. For example, with outer width 800,
                 // inner width 600, NewPSLeft 4 and video width 640, the result is 100 + 800*4/640
                 // = 105.
-                this.VideoWindowInPanel.Left = checked((int)Math.Round((double)(this.VideoWindowOutPanel.Width - this.VideoWindowInPanel.Width) / 2.0 + (double)this.VideoWindowOutPanel.Width * this.NewPSLeft / Conversions.ToDouble(this.VideoWidth.Text)));
-                this.VideoWindowInPanel.Top = checked((int)Math.Round((double)(this.VideoWindowOutPanel.Height - this.VideoWindowInPanel.Height) / 2.0 + (double)this.VideoWindowOutPanel.Height * this.NewPSTop / Conversions.ToDouble(this.VideoHeight.Text)));
+                this.VideoWindowInPanel.Left = checked((int)Math.Round((this.VideoWindowOutPanel.Width - this.VideoWindowInPanel.Width) / 2.0 + this.VideoWindowOutPanel.Width * this.NewPSLeft / Conversions.ToDouble(this.VideoWidth.Text)));
+                this.VideoWindowInPanel.Top = checked((int)Math.Round((this.VideoWindowOutPanel.Height - this.VideoWindowInPanel.Height) / 2.0 + this.VideoWindowOutPanel.Height * this.NewPSTop / Conversions.ToDouble(this.VideoHeight.Text)));
             }
         }
 

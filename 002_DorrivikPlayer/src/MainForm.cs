@@ -12,7 +12,6 @@ namespace DorrivikPlayer
 {
     public partial class MainForm : Form
     {
-        // Fields
         private IContainer components;
 
         /// <summary>
@@ -556,7 +555,7 @@ namespace DorrivikPlayer
         /// pointer-sized, as in a 32-bit or a 64-bit process.
         /// </summary>
         [DllImport("user32", EntryPoint = "SendMessageW", SetLastError = true, CharSet = CharSet.Ansi, ExactSpelling = true)]
-        private static extern IntPtr SendMessage(IntPtr hwnd, int uMgs, IntPtr wParam, IntPtr lParam);
+        private static extern IntPtr SendMessage(IntPtr hwnd, int uMsg, IntPtr wParam, IntPtr lParam);
         private bool DMRefreshV = false;
         public bool OpenVL = false;
         /// <summary>
