@@ -16,7 +16,7 @@ Public Class Main
         End
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' A failing statement is skipped instead of stopping the program. A command line with
         ' fewer than three "|" fields leaves the missing values as they were.
         On Error Resume Next
@@ -69,7 +69,7 @@ Public Class Main
         Dim str As Object
         Dim MyStream As System.IO.StreamReader
         Dim line As String
-        Dim s1 As String = ""
+        Dim 원래태그 As String = ""
         Dim 컬러값 As String
         Dim 임시str As Object
 
@@ -197,18 +197,18 @@ Public Class Main
                 시작자리 = ""
                 끝자리 = ""
                 문자열 = ""
-                시작자리 = 1
+                끝자리 = 1
                 If (InStr(1, line, "<font ", vbTextCompare) <> 0) Then
-                    끝자리 = InStr(1, line, "<font ", vbTextCompare)
+                    시작자리 = InStr(1, line, "<font ", vbTextCompare)
                     ' The ">" position plus 2 makes the Mid length cover the tag from "<" through
-                    ' ">". For "<font color=red>" at position 1, ">" is at 16, so 시작자리 is 18 and
+                    ' ">". For "<font color=red>" at position 1, ">" is at 16, so 끝자리 is 18 and
                     ' the length is 18 - 1 - 1 = 16.
-                    If (InStr(끝자리, line, ">", vbTextCompare) <> 0) Then
-                        시작자리 = InStr(끝자리, line, ">", vbTextCompare) + 2
-                        문자열 = Mid(line, 끝자리, 시작자리 - 끝자리 - 1)
+                    If (InStr(시작자리, line, ">", vbTextCompare) <> 0) Then
+                        끝자리 = InStr(시작자리, line, ">", vbTextCompare) + 2
+                        문자열 = Mid(line, 시작자리, 끝자리 - 시작자리 - 1)
                     End If
                 Else
-                    시작자리 = 시작자리 + 1
+                    끝자리 = 끝자리 + 1
                 End If
                 ' A "<font " with no later ">" leaves 문자열 empty. Exiting here keeps the loop from
                 ' running on it forever.
@@ -217,7 +217,7 @@ Public Class Main
                 End If
                 ' The original tag text is kept so the Replace after the inner loop can swap it
                 ' for the converted text.
-                s1 = 문자열
+                원래태그 = 문자열
                 ' Attributes are peeled one per branch, face then size then colour, until the tag
                 ' no longer contains "<font ".
                 Do While (InStr(1, 문자열, "<font ", vbTextCompare) <> 0)
@@ -617,32 +617,32 @@ Public Class Main
                         ' stripped from it.
                         Do While (InStr(1, 문자열, "<", vbTextCompare) <> 0)
                             Dim 시작위치, 끝위치 As Long
-                            Dim 문자열2 As String
+                            Dim 지울태그 As String
                             시작위치 = ""
                             끝위치 = ""
-                            문자열2 = ""
-                            시작위치 = 1
+                            지울태그 = ""
+                            끝위치 = 1
                             If (InStr(1, 문자열, "<", vbTextCompare) <> 0) Then
-                                끝위치 = InStr(1, 문자열, "<", vbTextCompare)
-                                If (InStr(끝위치, 문자열, ">", vbTextCompare) <> 0) Then
-                                    시작위치 = InStr(끝위치, 문자열, ">", vbTextCompare) + 2
-                                    문자열2 = Mid(문자열, 끝위치, 시작위치 - 끝위치 - 1)
+                                시작위치 = InStr(1, 문자열, "<", vbTextCompare)
+                                If (InStr(시작위치, 문자열, ">", vbTextCompare) <> 0) Then
+                                    끝위치 = InStr(시작위치, 문자열, ">", vbTextCompare) + 2
+                                    지울태그 = Mid(문자열, 시작위치, 끝위치 - 시작위치 - 1)
                                 End If
                             Else
-                                시작위치 = 시작위치 + 1
+                                끝위치 = 끝위치 + 1
                             End If
-                            If 문자열2 = "" Then
+                            If 지울태그 = "" Then
                                 Exit Do
                             End If
 
-                            문자열 = Replace(문자열, 문자열2, "", 1, -1, vbBinaryCompare)
+                            문자열 = Replace(문자열, 지울태그, "", 1, -1, vbBinaryCompare)
                             Application.DoEvents()
                         Loop
                     End If
                     Application.DoEvents()
                 Loop
                 ' Every copy of the original tag in the line is replaced, not only the first.
-                line = Replace(line, s1, 문자열, 1, -1, vbBinaryCompare)
+                line = Replace(line, 원래태그, 문자열, 1, -1, vbBinaryCompare)
                 Application.DoEvents()
             Loop
             ' A closing font tag resets the colour.
@@ -658,25 +658,25 @@ Public Class Main
             ' the line.
             Do While (InStr(1, line, "<", vbTextCompare) <> 0)
                 Dim 시작, 끝 As Long
-                Dim 문자열3 As String
+                Dim 지울태그 As String
                 시작 = ""
                 끝 = ""
-                문자열3 = ""
-                시작 = 1
+                지울태그 = ""
+                끝 = 1
                 If (InStr(1, line, "<", vbTextCompare) <> 0) Then
-                    끝 = InStr(1, line, "<", vbTextCompare)
-                    If (InStr(끝, line, ">", vbTextCompare) <> 0) Then
-                        시작 = InStr(끝, line, ">", vbTextCompare) + 2
-                        문자열3 = Mid(line, 끝, 시작 - 끝 - 1)
+                    시작 = InStr(1, line, "<", vbTextCompare)
+                    If (InStr(시작, line, ">", vbTextCompare) <> 0) Then
+                        끝 = InStr(시작, line, ">", vbTextCompare) + 2
+                        지울태그 = Mid(line, 시작, 끝 - 시작 - 1)
                     End If
                 Else
-                    시작 = 시작 + 1
+                    끝 = 끝 + 1
                 End If
-                If 문자열3 = "" Then
+                If 지울태그 = "" Then
                     Exit Do
                 End If
                 ' Replace removes every copy of that tag text in the line at once.
-                line = Replace(line, 문자열3, "", 1, -1, vbBinaryCompare)
+                line = Replace(line, 지울태그, "", 1, -1, vbBinaryCompare)
                 Application.DoEvents()
             Loop
             If SMI시간변수.Text = "" Then '시간값이 없을때 삭제
