@@ -277,7 +277,7 @@ Public Class MainForm
     ''' MarginR, MarginV, AlphaLevel, Encoding. Keep this order if any field changes.
     ''' </summary>
     Private Sub 시작버튼_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 시작버튼.Click
-        Dim 첫번째폰트, 두번째폰트, 세번째폰트, 외곽선폰트 As Integer
+        Dim 첫번째색상, 두번째색상, 세번째색상, 외곽선색상 As Integer
         Dim 굵게변수, 기울임변수 As String
         ' Only an empty box stops the run here.
         If SMI경로.Text = "" Then
@@ -301,14 +301,14 @@ Public Class MainForm
             기울임변수 = "0"
         End If
         자막설정결과.Text = "Default," & 폰트콤보.Text & "," & 사이즈콤보.Text & ","
-        첫번째폰트 = System.Drawing.ColorTranslator.ToOle(첫번째색상표시.BackColor)
-        자막설정결과.Text = 자막설정결과.Text & 첫번째폰트.ToString & ","
-        두번째폰트 = System.Drawing.ColorTranslator.ToOle(두번째색상표시.BackColor)
-        자막설정결과.Text = 자막설정결과.Text & 두번째폰트.ToString & ","
-        세번째폰트 = System.Drawing.ColorTranslator.ToOle(세번째색상표시.BackColor)
-        자막설정결과.Text = 자막설정결과.Text & 세번째폰트.ToString & ","
-        외곽선폰트 = System.Drawing.ColorTranslator.ToOle(외곽선색상표시.BackColor)
-        자막설정결과.Text = 자막설정결과.Text & 외곽선폰트.ToString & "," & 굵게변수 & "," & 기울임변수 & "," & BorderStyle변수.Text & "," & Outline변수.Text & "," & Shadow변수.Text & "," & Alignment변수.Text & "," & MarginL변수.Text & "," & MarginR변수.Text & "," & Val(Val(MarginV변수1.Text) + Val(MarginV변수2.Text)) / 2 & "," & 투명도업다운.Value & "," & Encoding변수.Text
+        첫번째색상 = System.Drawing.ColorTranslator.ToOle(첫번째색상표시.BackColor)
+        자막설정결과.Text = 자막설정결과.Text & 첫번째색상.ToString & ","
+        두번째색상 = System.Drawing.ColorTranslator.ToOle(두번째색상표시.BackColor)
+        자막설정결과.Text = 자막설정결과.Text & 두번째색상.ToString & ","
+        세번째색상 = System.Drawing.ColorTranslator.ToOle(세번째색상표시.BackColor)
+        자막설정결과.Text = 자막설정결과.Text & 세번째색상.ToString & ","
+        외곽선색상 = System.Drawing.ColorTranslator.ToOle(외곽선색상표시.BackColor)
+        자막설정결과.Text = 자막설정결과.Text & 외곽선색상.ToString & "," & 굵게변수 & "," & 기울임변수 & "," & BorderStyle변수.Text & "," & Outline변수.Text & "," & Shadow변수.Text & "," & Alignment변수.Text & "," & MarginL변수.Text & "," & MarginR변수.Text & "," & Val(Val(MarginV변수1.Text) + Val(MarginV변수2.Text)) / 2 & "," & 투명도업다운.Value & "," & Encoding변수.Text
 
         ' The header is the script info, a blank line, the style text, this style line, then an
         ' empty [Events] section. False overwrites an existing file, and Encoding.Unicode writes
