@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>The command-line conversion (S1, S2) and the rules it rests on.</summary>
+''' <summary>The command-line conversion and the rules it rests on.</summary>
 Public Class ConversionTests
     <Fact>
     Public Sub CommandLineAppendsDialogueAndEnds()

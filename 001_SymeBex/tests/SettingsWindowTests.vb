@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>The settings window (S3-S9), shown in this process as the program shows it.</summary>
+''' <summary>The settings window, shown in this process as the program shows it.</summary>
 Public Class SettingsWindowTests
     <Fact>
     Public Sub StartWritesHeaderThenConversionAppendsDialogue()

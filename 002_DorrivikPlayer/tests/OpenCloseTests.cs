@@ -5,7 +5,7 @@ using DorrivikPlayer;
 using Xunit;
 using static Player;
 
-/// <summary>Start, open, close, renderer, aspect and pan &amp; scan (D1-D5, D12-D14).</summary>
+/// <summary>Start, open, close, renderer, aspect and pan &amp; scan.</summary>
 public class OpenCloseTests
 {
     private const string Idle = "Dorrivik Player v1.0.0.0";

@@ -6,7 +6,7 @@ using DorrivikPlayer;
 using Xunit;
 using static Player;
 
-/// <summary>Playback, sound, screen and keys (D6-D11, D15-D22), on a made AVI of 600 s.</summary>
+/// <summary>Playback, sound, screen and keys, on a made AVI of 600 s.</summary>
 public class PlaybackTests
 {
     private static int Volume(MainForm form)
