@@ -20,7 +20,6 @@ Public Class Main
         ' A failing statement is skipped instead of stopping the program. A command line with
         ' fewer than three "|" fields leaves the missing values as they were.
         On Error Resume Next
-        Dim 입력값 As String = ""
         ' The command line has the form "input|output|show", split on "|".
         If (Command() <> "") Then
             InPutS = Split(Command(), "|")(0)     '입력 파일
@@ -71,7 +70,7 @@ Public Class Main
         Dim line As String
         Dim 원래태그 As String = ""
         Dim 컬러값 As String
-        Dim 임시str As Object
+        Dim 클래스이름 As Object
 
         ' The input is read in the system's default ANSI code page.
         MyStream = New System.IO.StreamReader(InPutS, System.Text.Encoding.Default)
@@ -87,11 +86,11 @@ Public Class Main
                 ' comparison and searches for the lowercase form.
                 line = Replace(line, "<p class=", LCase("<p class="), 1, -1, vbTextCompare)
                 str = Mid(line, InStr(1, line, "<p class=") + 9)
-                임시str = LCase(Strings.Left(str, InStr(1, str, ">", vbTextCompare) - 1))
-                If 임시str <> "krcc" Then
+                클래스이름 = LCase(Strings.Left(str, InStr(1, str, ">", vbTextCompare) - 1))
+                If 클래스이름 <> "krcc" Then
                     ' Any class name becomes krcc, so a single "<p class=krcc>" replacement
                     ' further down covers every class.
-                    line = Replace(line, "<p class=" & 임시str, "<p class=krcc", 1, -1, vbTextCompare)
+                    line = Replace(line, "<p class=" & 클래스이름, "<p class=krcc", 1, -1, vbTextCompare)
                 End If
             End If
 
